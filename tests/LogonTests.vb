@@ -3,7 +3,7 @@ Imports Select_OLEDB
 Public Class LogonTests
 
     Public Sub New()
-        p_odbConn.Close()
+        Fresh(p_odbConn)
     End Sub
 
     <Fact>

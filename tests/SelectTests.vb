@@ -6,8 +6,7 @@ Public Class SelectTests
     Private ReadOnly m_frm As New frmSelectOLEDB
 
     Public Sub New()
-        ResetEmp()
-        p_odbConn.Close()
+        Fresh(p_odbConn)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

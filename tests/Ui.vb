@@ -11,8 +11,16 @@ Imports Npgsql
 ''' </summary>
 Module Ui
 
-    ''' <summary>Runs the stand-in server's start script again, which resets EMP to its rows.</summary>
-    Sub ResetEmp()
+    Private ReadOnly m_answers As New List(Of Timer)
+
+    ''' <summary>
+    ''' Starts a test afresh: stops the answers a test before left waiting, closes the program's
+    ''' connection and runs the stand-in server's start script again, which resets EMP to its rows.
+    ''' </summary>
+    Sub Fresh(ByVal conn As Common.DbConnection)
+        m_answers.ForEach(Sub(tmr) tmr.Dispose())
+        m_answers.Clear()
+        conn.Close()
         Dim script As String = Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", "stubs", "oracle", "start")
         Using prc As Process = Process.Start(New ProcessStartInfo("bash", """" & script & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             prc.StandardOutput.ReadToEnd()
@@ -36,6 +44,7 @@ Module Ui
     ''' <summary>Calls act once, from a timer, with the topmost open form once it has that type name.</summary>
     Sub Answer(ByVal typeName As String, ByVal act As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 20}
+        m_answers.Add(tmr)
         AddHandler tmr.Tick,
             Sub()
                 Dim frm As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible)
