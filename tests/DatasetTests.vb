@@ -1,22 +1,14 @@
 Imports Dataset_OLEDB
 
 Public Class DatasetTests
-    Implements IDisposable
-
-    Private ReadOnly m_frm As New frmDatasetOLEDB
+    Inherits FormTest(Of frmDatasetOLEDB)
 
     Public Sub New()
-        Fresh(p_odbConn)
+        MyBase.New(p_odbConn)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        m_frm.Dispose()
-    End Sub
-
-    Private Function Start() As DataTable
-        LogOn()
-        m_frm.Show()
-        Assert.True(Pump(Function() p_odbConn.State = ConnectionState.Open))
+    Private Function StartAndQuery() As DataTable
+        Start()
         m_frm.cmdQuery.PerformClick()
         Assert.True(m_frm.cmdUpdate.Enabled)
         Return m_frm.dsOracle.Tables.Cast(Of DataTable).Single()
@@ -39,7 +31,7 @@ Public Class DatasetTests
 
     <Fact>
     Public Sub QueryFillsOneTableInEmpnoOrderAndASecondQueryReplacesIt()
-        Dim tbl As DataTable = Start()
+        Dim tbl As DataTable = StartAndQuery()
         Assert.Equal({7369D, 7499D, 7698D, 7839D, 7876D, 7902D}, Empnos(tbl))
 
         tbl.Rows.Add(7999)
@@ -50,7 +42,7 @@ Public Class DatasetTests
 
     <Fact>
     Public Sub UpdateWritesAChangedCellANewRowAndADeletedRow()
-        Dim tbl As DataTable = Start()
+        Dim tbl As DataTable = StartAndQuery()
         tbl.Rows(0)("ENAME") = "SMYTHE"
         tbl.Rows.Add(7999, "NEWMAN", "CLERK", 7902, #1/2/1990#, 950, Nothing, 20)
         tbl.Rows(5).Delete()
@@ -65,7 +57,7 @@ Public Class DatasetTests
 
     <Fact>
     Public Sub UpdateShowsTheConcurrencyErrorAndKeepsTheRowsWrittenBeforeIt()
-        Dim tbl As DataTable = Start()
+        Dim tbl As DataTable = StartAndQuery()
         Sql("UPDATE emp SET sal = $1 WHERE empno = $2", 1700D, 7499D)
         tbl.Rows(0)("ENAME") = "SMYTHE"
         tbl.Rows(1)("ENAME") = "ALLAN"

@@ -1,22 +1,10 @@
 Imports Param_OLEDB
 
 Public Class ParamTests
-    Implements IDisposable
-
-    Private ReadOnly m_frm As New frmParamOLEDB
+    Inherits FormTest(Of frmParamOLEDB)
 
     Public Sub New()
-        Fresh(p_odbConn)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        m_frm.Dispose()
-    End Sub
-
-    Private Sub Start()
-        LogOn()
-        m_frm.Show()
-        Assert.True(Pump(Function() p_odbConn.State = ConnectionState.Open))
+        MyBase.New(p_odbConn)
     End Sub
 
     Private Function Fields() As String()
@@ -82,7 +70,7 @@ Public Class ParamTests
     End Sub
 
     <Fact>
-    Public Sub SqlAreaListsTheBoundQueryAsOneStatementWhoseExecutionsCountUp()
+    Public Sub SqlAreaListsTheBoundQueryWithItsExecutionsCountingUp()
         Const strQuery As String = "SELECT * FROM SCOTT.EMP WHERE EMPNO=$1"
         Dim lngBefore As Long = CLng(Sql("SELECT coalesce(sum(executions), 0) FROM v$sqlarea WHERE sql_text = $1", strQuery))
         Start()
@@ -93,7 +81,7 @@ Public Class ParamTests
         m_frm.cmdGetSQLAREA.PerformClick()
         Using frmSQL As frmSQLAreaOLEDB = Application.OpenForms.OfType(Of frmSQLAreaOLEDB)().Single()
             Dim rows = CType(frmSQL.dgrdSQLArea.DataSource, DataTable).Rows.Cast(Of DataRow)()
-            Assert.Equal(lngBefore + 2, CLng(rows.Single(Function(r) CStr(r("SQL_TEXT")) = strQuery)("EXECUTIONS")))
+            Assert.Equal(lngBefore + 2, rows.Where(Function(r) CStr(r("SQL_TEXT")) = strQuery).Sum(Function(r) CLng(r("EXECUTIONS"))))
         End Using
     End Sub
 

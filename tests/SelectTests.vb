@@ -1,24 +1,15 @@
 Imports Select_OLEDB
 
 Public Class SelectTests
-    Implements IDisposable
-
-    Private ReadOnly m_frm As New frmSelectOLEDB
+    Inherits FormTest(Of frmSelectOLEDB)
 
     Public Sub New()
-        Fresh(p_odbConn)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        m_frm.Dispose()
+        MyBase.New(p_odbConn)
     End Sub
 
     <Fact>
     Public Sub QueryFillsTheFieldsFromItsRowAndClearsThemWhenTheRowIsGone()
-        LogOn()
-        m_frm.Show()
-        Assert.True(Pump(Function() p_odbConn.State = ConnectionState.Open))
-
+        Start()
         m_frm.cmdQuery.PerformClick()
         Assert.Equal({"7876", "ADAMS", "CLERK", "1987/05/23", "1100.00", "20"},
                      {m_frm.txtEMPNO.Text, m_frm.txtENAME.Text, m_frm.txtJOB.Text, m_frm.txtHIREDATE.Text, m_frm.txtSAL.Text, m_frm.txtDEPTNO.Text})

@@ -89,3 +89,28 @@ Module Ui
     End Function
 
 End Module
+
+''' <summary>A test of one program's main form: EMP reset, connection closed, the form disposed after.</summary>
+Public MustInherit Class FormTest(Of T As {Form, New})
+    Implements IDisposable
+
+    Protected ReadOnly m_frm As New T
+    Private ReadOnly m_conn As Common.DbConnection
+
+    Protected Sub New(ByVal conn As Common.DbConnection)
+        m_conn = conn
+        Fresh(conn)
+    End Sub
+
+    ''' <summary>Shows the form and logs on through its logon dialog.</summary>
+    Protected Sub Start()
+        LogOn()
+        m_frm.Show()
+        Assert.True(Pump(Function() m_conn.State = ConnectionState.Open))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_frm.Dispose()
+    End Sub
+
+End Class
