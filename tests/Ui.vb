@@ -78,7 +78,7 @@ Module Ui
         Return box
     End Function
 
-    ''' <summary>Shows the form, and pumps messages until done holds or 10 seconds pass.</summary>
+    ''' <summary>Pumps messages until done holds or 10 seconds pass.</summary>
     Function Pump(ByVal done As Func(Of Boolean)) As Boolean
         Dim limit As Date = Now.AddSeconds(10)
         Do Until done() OrElse Now > limit
