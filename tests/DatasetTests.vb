@@ -20,13 +20,15 @@ Public Class DatasetTests
 
     <Fact>
     Public Sub StartsWithUpdateDisabledAndCancelClosesIt()
+        Dim blnUpdate As Boolean = True
         Answer("frmLogonOLEDB",
             Sub(dlg)
-                Assert.False(m_frm.cmdUpdate.Enabled)
+                blnUpdate = m_frm.cmdUpdate.Enabled
                 CType(dlg.Controls("cmdCancel"), Button).PerformClick()
             End Sub)
         m_frm.Show()
         Assert.True(Pump(Function() m_frm.IsDisposed))
+        Assert.False(blnUpdate)
     End Sub
 
     <Fact>
