@@ -35,11 +35,17 @@ Public Class DatasetTests
     Public Sub QueryFillsOneTableInEmpnoOrderAndASecondQueryReplacesIt()
         Dim tbl As DataTable = StartAndQuery()
         Assert.Equal({7369D, 7499D, 7698D, 7839D, 7876D, 7902D}, Empnos(tbl))
+        ' The rows that the grid shows when Table1 is opened.
+        Dim grid = m_frm.dgrdDataset
+        Dim shown = Function() CType(CType(grid.BindingContext(grid.DataSource, "Table1"), CurrencyManager).List, DataView).Table
+        Assert.Same(tbl, shown())
 
         tbl.Rows.Add(7999)
         Sql("DELETE FROM emp WHERE empno = $1", 7698D)
         m_frm.cmdQuery.PerformClick()
-        Assert.Equal({7369D, 7499D, 7839D, 7876D, 7902D}, Empnos(m_frm.dsOracle.Tables.Cast(Of DataTable).Single()))
+        tbl = m_frm.dsOracle.Tables.Cast(Of DataTable).Single()
+        Assert.Equal({7369D, 7499D, 7839D, 7876D, 7902D}, Empnos(tbl))
+        Assert.Same(tbl, shown())
     End Sub
 
     <Fact>

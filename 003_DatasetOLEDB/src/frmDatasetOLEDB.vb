@@ -105,6 +105,8 @@ Partial Public Class frmDatasetOLEDB
 
             '-- 更新ボタンを使用可
 
+            ' A fresh BindingContext, so the grid drops the list it keeps for the removed Table1.
+            Me.dgrdDataset.BindingContext = New BindingContext()
             Me.dgrdDataset.Refresh()
             ' Enabled only after Fill succeeds, so cmdUpdate_Click always has m_tblRst loaded.
             Me.cmdUpdate.Enabled = True
