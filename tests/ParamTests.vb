@@ -55,8 +55,10 @@ Public Class ParamTests
         m_frm.txtHIREDATE.Text = "1988/01/02"
         m_frm.txtSAL.Text = "1234.5"
         m_frm.txtDEPTNO.Text = "30"
+        m_frm.txtParam.Text = "7369"
         m_frm.cmdUpdate.PerformClick()
         Assert.Equal("7876 BAKER ANALYST 1988-01-02 1234.50 30", Row(7876D))
+        Assert.Equal("7369 SMITH CLERK 1980-12-17 800.00 20", Row(7369D))
     End Sub
 
     <Fact>
@@ -65,7 +67,9 @@ Public Class ParamTests
         m_frm.cmdQuery.PerformClick()
         Sql("DELETE FROM emp WHERE empno = $1", 7876D)
         m_frm.txtENAME.Text = "BAKER"
+        Dim msg = NextMessage()
         m_frm.cmdUpdate.PerformClick()
+        Assert.Null(msg.Value)
         Assert.Equal("7876 BAKER CLERK 1987-05-23 1100.00 20", Row(7876D))
     End Sub
 

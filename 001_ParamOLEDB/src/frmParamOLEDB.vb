@@ -143,7 +143,8 @@ Public Class frmParamOLEDB
 
                 ' パラメタ オブジェクトを追加する
                 odbParm = .Parameters.Add("VAR", OleDbType.Decimal)
-                odbParm.Value = txtParam.Text.Trim
+                ' The row shown in the fields is written, whatever txtParam holds by now.
+                odbParm.Value = txtEMPNO.Text
                 odbReader = .ExecuteReader()
                 ' The row is read again at Update time, so a row deleted since the query is
                 ' inserted instead of updated.
@@ -175,8 +176,8 @@ Public Class frmParamOLEDB
 
                 ' UPDATE or INSERT
                 .CommandText = strSQL
-                ' OleDbCommand binds parameters by position. VAR is taken out and added again
-                ' last, so it lines up with the trailing WHERE EMPNO=:VAR.
+                ' OleDbCommand binds parameters by position. VAR is taken out and, for UPDATE
+                ' only, added again last, so it lines up with the trailing WHERE EMPNO=:VAR.
                 .Parameters.Remove(odbParm)
                 If Not blnFound Then
                     ' EMPNO goes first only for INSERT, where :EMPNO is the first placeholder.
@@ -187,8 +188,8 @@ Public Class frmParamOLEDB
                 .Parameters.Add("HIREDATE", OleDbType.VarChar).Value = If(blnFound, txtHIREDATE.Text.Trim, txtHIREDATE.Text)
                 .Parameters.Add("SAL", OleDbType.VarChar).Value = txtSAL.Text.Trim
                 .Parameters.Add("DEPTNO", OleDbType.VarChar).Value = txtDEPTNO.Text.Trim
-                .Parameters.Add(odbParm)
-                odbParm.Value = txtParam.Text.Trim
+                If blnFound Then .Parameters.Add(odbParm)
+                odbParm.Value = txtEMPNO.Text
                 .ExecuteNonQuery()
             End With
         Catch                                           ' Exception が発生した時
@@ -199,7 +200,7 @@ Public Class frmParamOLEDB
                 If Not odbReader Is Nothing AndAlso Not odbReader.IsClosed Then
                     odbReader.Close()
                 End If
-                odbCmd.Parameters.RemoveAt("VAR")
+                If odbCmd.Parameters.Contains("VAR") Then odbCmd.Parameters.RemoveAt("VAR")
                 odbCmd.Dispose()
             End If
 

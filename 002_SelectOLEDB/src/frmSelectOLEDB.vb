@@ -44,6 +44,8 @@ Public Class frmSelectOLEDB
 
             '「キャンセル」ボタンが押された場合、アプリケーションを終了
             Me.Close()
+        Else
+            frmDlg.Dispose()
         End If
 
         Me.Cursor = Cursors.Default

@@ -62,8 +62,8 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' OLE DB binds parameters by position: each marker outside quoted strings, ? or :NAME,
-        ''' becomes $1, $2, ... and takes the parameter at that position. Parameters past the
-        ''' last marker are not sent.
+        ''' becomes $1, $2, ... and takes the parameter at that position. Like the provider, it
+        ''' refuses a command that holds parameters past the last marker.
         ''' </summary>
         Private Function ToNpgsql() As NpgsqlCommand
             Dim npgCmd As New NpgsqlCommand With {.Connection = Connection.NpgsqlConnection}
@@ -74,6 +74,9 @@ Namespace Global.System.Data.OleDb
                     npgCmd.Parameters.Add(m_parameters.Item(npgCmd.Parameters.Count).ToNpgsql())
                     Return "$" & npgCmd.Parameters.Count
                 End Function)
+            If npgCmd.Parameters.Count < m_parameters.Count Then
+                Throw New InvalidOperationException(m_parameters.Count & " parameters are bound to " & npgCmd.Parameters.Count & " markers.")
+            End If
             Return npgCmd
         End Function
 
