@@ -25,7 +25,7 @@ Public Class frmParamOLEDB
     End Sub
 
 #End Region
-    Private Sub frmParmOLEDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmParamOLEDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtParam.Text = "7876"
         txtEMPNO.Text = ""
         txtENAME.Text = ""

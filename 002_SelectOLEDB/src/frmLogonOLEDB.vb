@@ -18,7 +18,7 @@ Public Class frmLogonOLEDB
         ' Windows フォーム デザイナーの初期化より後に初期化処理を追加してください
     End Sub
 
-    Private Sub frmLogonOO4O_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLogonOLEDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Height = pclngHeightMin
 
         'デフォルト値をセット

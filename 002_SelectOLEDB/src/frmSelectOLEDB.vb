@@ -54,7 +54,7 @@ Public Class frmSelectOLEDB
     Private Sub cmdQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuery.Click
         Dim sSQL As String
         Dim odbComm As New OleDbCommand()
-        Dim odrLatest As OleDbDataReader
+        Dim odbReader As OleDbDataReader
         Dim sMSG As String
 
         sSQL = lblSQL.Text.Trim()  '実行するＳＱＬ
@@ -69,16 +69,16 @@ Public Class frmSelectOLEDB
             odbComm.CommandText = sSQL
 
             'SQLを実行し、実行結果のDataReaderを取得
-            odrLatest = odbComm.ExecuteReader()
+            odbReader = odbComm.ExecuteReader()
 
             ' Only the first row is shown. With no row, the fields are cleared.
-            If odrLatest.Read Then
-                txtEMPNO.Text = Format(odrLatest("EMPNO"), "0000")
-                txtENAME.Text = odrLatest("ENAME")
-                txtJOB.Text = odrLatest("JOB")
-                txtHIREDATE.Text = Format(odrLatest("HIREDATE"), "yyyy/MM/dd")
-                txtSAL.Text = Format(odrLatest("SAL"), "####0.00")
-                txtDEPTNO.Text = Format(odrLatest("DEPTNO"), "00")
+            If odbReader.Read Then
+                txtEMPNO.Text = Format(odbReader("EMPNO"), "0000")
+                txtENAME.Text = odbReader("ENAME")
+                txtJOB.Text = odbReader("JOB")
+                txtHIREDATE.Text = Format(odbReader("HIREDATE"), "yyyy/MM/dd")
+                txtSAL.Text = Format(odbReader("SAL"), "####0.00")
+                txtDEPTNO.Text = Format(odbReader("DEPTNO"), "00")
             Else
                 txtEMPNO.Text = ""
                 txtENAME.Text = ""
@@ -94,11 +94,11 @@ Public Class frmSelectOLEDB
             '例外発生に関わらず、必ず行う処理
             'クローズ処理
             If (odbComm IsNot Nothing) Then
-                ' If ExecuteReader threw, odrLatest was never assigned, so check for Nothing
+                ' If ExecuteReader threw, odbReader was never assigned, so check for Nothing
                 ' before closing.
-                If (odrLatest IsNot Nothing) AndAlso (Not odrLatest.IsClosed) Then
+                If (odbReader IsNot Nothing) AndAlso (Not odbReader.IsClosed) Then
                     '(3)データリーダーのクローズ
-                    odrLatest.Close()
+                    odbReader.Close()
                 End If
                 '(4)コマンドオブジェクトのクローズ
                 odbComm.Dispose()
